@@ -327,6 +327,9 @@ Public Class Form2
             Case = 16
                 PF_4 = "bi"
 
+            Case = 17
+                PF_4 = "in"
+
             Case = 18
                 PF_4 = "sp"
 
