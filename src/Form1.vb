@@ -61,6 +61,7 @@ Public Class Form1
                 Case 19 To anzahlCo
                     comboBoxes(z).Visible = False
             End Select
+            comboBoxes(z).SelectedIndex = 0
             AddHandler comboBoxes(z).SelectedIndexChanged, AddressOf COChanged
         Next
         Panel1.Controls.AddRange(comboBoxes)
@@ -175,8 +176,7 @@ Public Class Form1
     ''' </summary>
     Private Sub COChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         For z = 1 To anzahlCo
-            ' A combo with no selection yet has SelectedItem Nothing, which VB compares equal to
-            ' "".
+            ' A row without an exam role has the empty first item selected.
             If comboBoxes(z).SelectedItem <> "" Then
                 For y = 1 To 4
                     checkBoxes((z - 1) * 4 + y).Checked = True

@@ -1179,7 +1179,7 @@ Public Class Form2
                                             End If
                                             ALLEZK += 1
                                         End If
-                                    Case "Zussatzkurs PH"
+                                    Case "Zusatzkurs PH"
                                         If PHEK < 2 And (LKEK < 2 Or Not text2Boxes(53).BackColor = Color.LightPink) And EKGES < 4 And (Val(Form1.textBoxes(14).Text) >= 3) And ALLEZK < 8 Then 'Wenn HS-Physik >=3
                                             text2Boxes(i).BackColor = Color.Yellow
                                             Anzahl3 += 1
