@@ -28,7 +28,6 @@ Public Class Form1
     Public mysizeZCombo As Object = New Size(122, 21)
     Public mysizeCheck As Object = New Size(20, 20)
     Public mysizeText As Object = New Size(44, 22)
-    Public pagecounter As Integer
 
     ''' <summary>
     ''' Builds the 25-row grid at runtime: a role combo, four semester check boxes and an hours box
@@ -41,7 +40,7 @@ Public Class Form1
         For z = 1 To anzahlCo
             ' Each Int term opens a 6 px gap between row groups, before rows 9, 13, 18 and 19. Row
             ' 13, for example, sits at 49 + 12 * 22 + 12 = 325.
-            x = 49 + (z - 1) * 22 + 6 * (Microsoft.VisualBasic.Int((z - 1) / 8) - Microsoft.VisualBasic.Int((z - 1) / 16) + Microsoft.VisualBasic.Int((z - 1) / 12) + Microsoft.VisualBasic.Int((z - 1) / 17) + Microsoft.VisualBasic.Int((z - 1) / 18))
+            x = 49 + (z - 1) * 22 + 6 * (Int((z - 1) / 8) - Int((z - 1) / 16) + Int((z - 1) / 12) + Int((z - 1) / 17) + Int((z - 1) / 18))
             comboBoxes(z) = New ComboBox()
             comboBoxes(z).Location = New Point(112, x)
             comboBoxes(z).Size = mysizeCombo
@@ -72,7 +71,7 @@ Public Class Form1
             y = 210 + ((z - 1) Mod 4) * 45
             ' Same group gaps as the combos, driven by the check box index instead of the row: 32
             ' boxes correspond to row 9, 48 to row 13, and so on.
-            x = 51 + Microsoft.VisualBasic.Int((z - 1) / 4) * 22 + 6 * (Microsoft.VisualBasic.Int((z - 1) / 32) - Microsoft.VisualBasic.Int((z - 1) / 64) + Microsoft.VisualBasic.Int((z - 1) / 48) + Microsoft.VisualBasic.Int((z - 1) / 68) + Microsoft.VisualBasic.Int((z - 1) / 72) - 2 * Microsoft.VisualBasic.Int((z - 1) / 96))
+            x = 51 + Int((z - 1) / 4) * 22 + 6 * (Int((z - 1) / 32) - Int((z - 1) / 64) + Int((z - 1) / 48) + Int((z - 1) / 68) + Int((z - 1) / 72) - 2 * Int((z - 1) / 96))
             checkBoxes(z) = New CheckBox()
             checkBoxes(z).Location = New Point(y, x)
             checkBoxes(z).Size = mysizeCheck
@@ -96,7 +95,7 @@ Public Class Form1
         For z = 1 To anzahlCo
             ' The last term pulls row 25 back into line with the extra-course combos at 513 + (z -
             ' 1) * 22.
-            x = 49 + (z - 1) * 22 + 6 * (Microsoft.VisualBasic.Int((z - 1) / 8) - Microsoft.VisualBasic.Int((z - 1) / 16) + Microsoft.VisualBasic.Int((z - 1) / 12) + Microsoft.VisualBasic.Int((z - 1) / 17) + Microsoft.VisualBasic.Int((z - 1) / 18) - 2 * Microsoft.VisualBasic.Int((z - 1) / 24))
+            x = 49 + (z - 1) * 22 + 6 * (Int((z - 1) / 8) - Int((z - 1) / 16) + Int((z - 1) / 12) + Int((z - 1) / 17) + Int((z - 1) / 18) - 2 * Int((z - 1) / 24))
             textBoxes(z) = New TextBox()
             textBoxes(z).Location = New Point(390, x)
             textBoxes(z).Size = mysizeText
@@ -313,15 +312,12 @@ Public Class Form1
     End Sub
 
     Private Sub ButtonLDruck_Click(sender As Object, e As EventArgs) Handles ButtonLDruck.Click
-        Dim ErrorMsgButtons As Object
-        Dim ErrorMsgText As Object
         ' Form2 opens only after a check with no errors and no input change since.
         If LKontrolle Then
             Form2.Show()
         Else
-            ErrorMsgButtons = MsgBoxStyle.Exclamation
-            ErrorMsgText = MsgBox("Bitte überprüfen Sie Ihre Planung zunächst mit dem Kontrollknopf!",
-                             CType(ErrorMsgButtons, MsgBoxStyle), "Achtung!")
+            MsgBox("Bitte überprüfen Sie Ihre Planung zunächst mit dem Kontrollknopf!",
+                             MsgBoxStyle.Exclamation, "Achtung!")
         End If
     End Sub
 
@@ -343,7 +339,6 @@ Public Class Form1
         Dim lf As Integer = 0
         Dim f3 As Integer = 0
         Dim f4 As Integer = 0
-        Dim sprthrz As Integer = 0
         For z = 1 To anzahlCo
             If comboBoxes(z).SelectedItem = "LF" Then lf += 1
         Next
@@ -695,7 +690,6 @@ Public Class Form1
 
         ' These counters are in courses, not hours.
         Dim zusatz As Integer = 0
-        Dim seminar As Integer = 0
         Dim zusatzjws As Integer = 0
         Dim zusatzlf As Integer = 0
         Dim semjws As Integer = 0
@@ -705,14 +699,14 @@ Public Class Form1
         If Val(textBoxes(19).Text) > 0 Then
             ' Int(hours / 1.5) turns JWS back into a semester count: 3 hours gives 2 courses. Rows
             ' 19-25 never hold LF, so 1.5 per semester always applies.
-            zusatz += Microsoft.VisualBasic.Int(Val(textBoxes(19).Text) / 1.5)
+            zusatz += Int(Val(textBoxes(19).Text) / 1.5)
             ' Ensemble courses count toward the LF extras only when row 2 is LF.
-            If comboBoxes(2).Text = "LF" Then zusatzlf += Microsoft.VisualBasic.Int(Val(textBoxes(19).Text) / 1.5)
+            If comboBoxes(2).Text = "LF" Then zusatzlf += Int(Val(textBoxes(19).Text) / 1.5)
         End If
 
         If Val(textBoxes(20).Text) > 0 Then
-            zusatz += Microsoft.VisualBasic.Int(Val(textBoxes(20).Text) / 1.5)
-            If comboBoxes(2).Text = "LF" Then zusatzlf += Microsoft.VisualBasic.Int(Val(textBoxes(20).Text) / 1.5)
+            zusatz += Int(Val(textBoxes(20).Text) / 1.5)
+            If comboBoxes(2).Text = "LF" Then zusatzlf += Int(Val(textBoxes(20).Text) / 1.5)
         End If
 
         For z = 1 To 5
@@ -720,46 +714,45 @@ Public Class Form1
 
                 Select Case comboZBoxes(z).Text
                     Case "Zusatzkurs DE"
-                        zusatz += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        zusatzkurs += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        If comboBoxes(1).Text = "LF" Then zusatzlf += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatz += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatzkurs += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        If comboBoxes(1).Text = "LF" Then zusatzlf += Int(Val(textBoxes(20 + z).Text) / 1.5)
                     Case "Zusatzkurs EN"
-                        zusatz += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        zusatzjws += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        zusatzkurs += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        If comboBoxes(4).Text = "LF" Then zusatzlf += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatz += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatzjws += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatzkurs += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        If comboBoxes(4).Text = "LF" Then zusatzlf += Int(Val(textBoxes(20 + z).Text) / 1.5)
                     Case "Zusatzkurs FR"
-                        zusatz += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        zusatzkurs += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        If comboBoxes(5).Text = "LF" Then zusatzlf += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatz += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatzkurs += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        If comboBoxes(5).Text = "LF" Then zusatzlf += Int(Val(textBoxes(20 + z).Text) / 1.5)
                     Case "Zusatzkurs MA"
-                        zusatz += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        zusatzkurs += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        If comboBoxes(13).Text = "LF" Then zusatzlf += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatz += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatzkurs += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        If comboBoxes(13).Text = "LF" Then zusatzlf += Int(Val(textBoxes(20 + z).Text) / 1.5)
                     Case "Zusatzkurs PH"
-                        zusatz += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        zusatzkurs += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        If comboBoxes(14).Text = "LF" Then zusatzlf += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatz += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatzkurs += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        If comboBoxes(14).Text = "LF" Then zusatzlf += Int(Val(textBoxes(20 + z).Text) / 1.5)
                     Case "Zusatzkurs CH"
-                        zusatz += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        zusatzkurs += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        If comboBoxes(15).Text = "LF" Then zusatzlf += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatz += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatzkurs += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        If comboBoxes(15).Text = "LF" Then zusatzlf += Int(Val(textBoxes(20 + z).Text) / 1.5)
                     Case "Zusatzkurs BI"
-                        zusatz += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        zusatzkurs += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        If comboBoxes(16).Text = "LF" Then zusatzlf += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatz += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatzkurs += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        If comboBoxes(16).Text = "LF" Then zusatzlf += Int(Val(textBoxes(20 + z).Text) / 1.5)
                     Case "Studium und Beruf"
-                        zusatz += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatz += Int(Val(textBoxes(20 + z).Text) / 1.5)
                     Case "Seminarkurs EN"
-                        zusatz += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        zusatzjws += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        semjws += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        If comboBoxes(4).Text = "LF" Then zusatzlf += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatz += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatzjws += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        semjws += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        If comboBoxes(4).Text = "LF" Then zusatzlf += Int(Val(textBoxes(20 + z).Text) / 1.5)
                     Case "Seminarkurs GEO"
-                        zusatz += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        seminarlf += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        seminar += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        If comboBoxes(11).Text = "LF" Then zusatzlf += Microsoft.VisualBasic.Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatz += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        seminarlf += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        If comboBoxes(11).Text = "LF" Then zusatzlf += Int(Val(textBoxes(20 + z).Text) / 1.5)
                 End Select
             End If
         Next
