@@ -34,15 +34,15 @@ Public Class Form1
     ''' per row, plus the extra-course combos.
     ''' </summary>
     Public Sub New()
-        Dim x, y, z As Integer
+        Dim posX, posY, z As Integer
         InitializeComponent()
         ReDim comboBoxes(anzahlCo)
         For z = 1 To anzahlCo
             ' Each Int term opens a 6 px gap between row groups, before rows 9, 13, 18 and 19. Row
             ' 13, for example, sits at 49 + 12 * 22 + 12 = 325.
-            x = 49 + (z - 1) * 22 + 6 * (Int((z - 1) / 8) - Int((z - 1) / 16) + Int((z - 1) / 12) + Int((z - 1) / 17) + Int((z - 1) / 18))
+            posY = 49 + (z - 1) * 22 + 6 * (Int((z - 1) / 8) - Int((z - 1) / 16) + Int((z - 1) / 12) + Int((z - 1) / 17) + Int((z - 1) / 18))
             comboBoxes(z) = New ComboBox()
-            comboBoxes(z).Location = New Point(112, x)
+            comboBoxes(z).Location = New Point(112, posY)
             comboBoxes(z).Size = mysizeCombo
             comboBoxes(z).DropDownStyle = ComboBoxStyle.DropDownList
             comboBoxes(z).Items.Add("")
@@ -68,12 +68,12 @@ Public Class Form1
         ReDim checkBoxes(anzahlCh)
         For z = 1 To anzahlCh
             ' Four columns, 45 px apart, one per semester.
-            y = 210 + ((z - 1) Mod 4) * 45
+            posX = 210 + ((z - 1) Mod 4) * 45
             ' Same group gaps as the combos, driven by the check box index instead of the row: 32
             ' boxes correspond to row 9, 48 to row 13, and so on.
-            x = 51 + Int((z - 1) / 4) * 22 + 6 * (Int((z - 1) / 32) - Int((z - 1) / 64) + Int((z - 1) / 48) + Int((z - 1) / 68) + Int((z - 1) / 72) - 2 * Int((z - 1) / 96))
+            posY = 51 + Int((z - 1) / 4) * 22 + 6 * (Int((z - 1) / 32) - Int((z - 1) / 64) + Int((z - 1) / 48) + Int((z - 1) / 68) + Int((z - 1) / 72) - 2 * Int((z - 1) / 96))
             checkBoxes(z) = New CheckBox()
-            checkBoxes(z).Location = New Point(y, x)
+            checkBoxes(z).Location = New Point(posX, posY)
             checkBoxes(z).Size = mysizeCheck
             Select Case z
                 ' These semesters are compulsory: all four of rows 1, 13 and 18, and semesters 3/4
@@ -95,9 +95,9 @@ Public Class Form1
         For z = 1 To anzahlCo
             ' The last term pulls row 25 back into line with the extra-course combos at 513 + (z -
             ' 1) * 22.
-            x = 49 + (z - 1) * 22 + 6 * (Int((z - 1) / 8) - Int((z - 1) / 16) + Int((z - 1) / 12) + Int((z - 1) / 17) + Int((z - 1) / 18) - 2 * Int((z - 1) / 24))
+            posY = 49 + (z - 1) * 22 + 6 * (Int((z - 1) / 8) - Int((z - 1) / 16) + Int((z - 1) / 12) + Int((z - 1) / 17) + Int((z - 1) / 18) - 2 * Int((z - 1) / 24))
             textBoxes(z) = New TextBox()
-            textBoxes(z).Location = New Point(390, x)
+            textBoxes(z).Location = New Point(390, posY)
             textBoxes(z).Size = mysizeText
             textBoxes(z).Enabled = False
             textBoxes(z).BackColor = Color.White
@@ -221,21 +221,21 @@ Public Class Form1
     ''' Recomputes every row's yearly weekly hours (JWS) and the total.
     ''' </summary>
     Private Sub Neuberechnung()
-        Dim x As Double = 0
-        Dim y As Double
-        For z = 1 To 25
+        Dim jws As Double = 0
+        Dim summe As Double
+        For z = 1 To anzahlCo
             ' Row 18 ignores its check boxes and gets a fixed value.
             If z <> 18 Then
                 If comboBoxes(z).Text = "LF" Then
                     ' CInt(True) is -1, hence the negative factor. An LF semester counts 2.5, so
                     ' four LF semesters give -2.5 * -4 = 10. Two basic semesters give -1.5 * -2 =
                     ' 3.
-                    x = -2.5 * (CInt(checkBoxes(4 * z - 3).Checked) +
+                    jws = -2.5 * (CInt(checkBoxes(4 * z - 3).Checked) +
                                 CInt(checkBoxes(4 * z - 2).Checked) +
                                 CInt(checkBoxes(4 * z - 1).Checked) +
                                 CInt(checkBoxes(4 * z).Checked))
                 Else
-                    x = -1.5 * (CInt(checkBoxes(4 * z - 3).Checked) +
+                    jws = -1.5 * (CInt(checkBoxes(4 * z - 3).Checked) +
                                 CInt(checkBoxes(4 * z - 2).Checked) +
                                     CInt(checkBoxes(4 * z - 1).Checked) +
                                 CInt(checkBoxes(4 * z).Checked))
@@ -243,20 +243,20 @@ Public Class Form1
             Else
                 ' Row 18 counts 4 hours, or 7 once any exam role is chosen for it.
                 If comboBoxes(18).Text = "" Then
-                    x = 4
+                    jws = 4
                 Else
-                    x = 7
+                    jws = 7
                 End If
             End If
             ' Str and Val both use "." as the decimal separator regardless of culture, so values
             ' like " 2.5" read back correctly. Str adds a leading space for positive values.
-            textBoxes(z).Text = Str(x)
+            textBoxes(z).Text = Str(jws)
         Next
-        y = 0
+        summe = 0
         For z = 1 To anzahlCo
-            y = y + Val(textBoxes(z).Text)
+            summe = summe + Val(textBoxes(z).Text)
         Next
-        TextBoxSum.Text = Str(y)
+        TextBoxSum.Text = Str(summe)
 
     End Sub
 
@@ -690,10 +690,10 @@ Public Class Form1
 
         ' These counters are in courses, not hours.
         Dim zusatz As Integer = 0
-        Dim zusatzjws As Integer = 0
+        Dim zusatzenglisch As Integer = 0
         Dim zusatzlf As Integer = 0
-        Dim semjws As Integer = 0
-        Dim seminarlf As Integer = 0
+        Dim seminarenglisch As Integer = 0
+        Dim seminargeo As Integer = 0
         Dim zusatzkurs As Integer = 0
 
         If Val(textBoxes(19).Text) > 0 Then
@@ -719,7 +719,7 @@ Public Class Form1
                         If comboBoxes(1).Text = "LF" Then zusatzlf += Int(Val(textBoxes(20 + z).Text) / 1.5)
                     Case "Zusatzkurs EN"
                         zusatz += Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        zusatzjws += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatzenglisch += Int(Val(textBoxes(20 + z).Text) / 1.5)
                         zusatzkurs += Int(Val(textBoxes(20 + z).Text) / 1.5)
                         If comboBoxes(4).Text = "LF" Then zusatzlf += Int(Val(textBoxes(20 + z).Text) / 1.5)
                     Case "Zusatzkurs FR"
@@ -746,12 +746,12 @@ Public Class Form1
                         zusatz += Int(Val(textBoxes(20 + z).Text) / 1.5)
                     Case "Seminarkurs EN"
                         zusatz += Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        zusatzjws += Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        semjws += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        zusatzenglisch += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        seminarenglisch += Int(Val(textBoxes(20 + z).Text) / 1.5)
                         If comboBoxes(4).Text = "LF" Then zusatzlf += Int(Val(textBoxes(20 + z).Text) / 1.5)
                     Case "Seminarkurs GEO"
                         zusatz += Int(Val(textBoxes(20 + z).Text) / 1.5)
-                        seminarlf += Int(Val(textBoxes(20 + z).Text) / 1.5)
+                        seminargeo += Int(Val(textBoxes(20 + z).Text) / 1.5)
                         If comboBoxes(11).Text = "LF" Then zusatzlf += Int(Val(textBoxes(20 + z).Text) / 1.5)
                 End Select
             End If
@@ -760,7 +760,7 @@ Public Class Form1
         ' Shows the hint unless BLL is ticked and its subject is EN.
         If CheckBox85.Checked = False OrElse
            ComboBox1.Text <> "EN" Then
-            If semjws > 0 Then
+            If seminarenglisch > 0 Then
                 fehlerb = "Hinweis:"
                 fehlerc = "Der Seminarkurs EN bereitet eine BLL vor. " &
                     "Daher sollte als 5. PK BLL mit dem Fach EN gewählt werden!"
@@ -770,7 +770,7 @@ Public Class Form1
 
         If CheckBox85.Checked = False OrElse
            ComboBox1.Text <> "GEO" Then
-            If seminarlf > 0 Then
+            If seminargeo > 0 Then
                 fehlerb = "Hinweis:"
                 fehlerc = "Der Seminarkurs GEO bereitet eine BLL vor. " &
                     "Daher sollte als 5. PK BLL mit dem Fach GEO gewählt werden!"
@@ -778,21 +778,21 @@ Public Class Form1
             End If
         End If
 
-        If comboBoxes(4).Text <> "LF" And semjws > 0 Then
+        If comboBoxes(4).Text <> "LF" And seminarenglisch > 0 Then
             fehlerb = "Hinweis:"
             fehlerc = "Der Seminarkurs EN (Shakespeare) " &
                 "sollte in Verbindung mit dem Leistungsfach Englisch gewählt werden!"
             TextBoxLError.Text &= vbNewLine & fehlerb & "  " & fehlerc
         End If
 
-        If zusatzjws > 2 Then
+        If zusatzenglisch > 2 Then
             fehlerb = "Hinweis:"
             fehlerc = "Höchstens zwei Zusatzkurse/Seminarkurse " &
                 "im Fach Englisch können eingebracht werden!"
             TextBoxLError.Text &= vbNewLine & fehlerb & "  " & fehlerc
         End If
 
-        If semjws + seminarlf > 2 Then
+        If seminarenglisch + seminargeo > 2 Then
             fehlerb = "Hinweis:"
             fehlerc = "Höchstens zwei Seminarkurse können eingebracht werden!"
             TextBoxLError.Text &= vbNewLine & fehlerb & "  " & fehlerc
