@@ -26,7 +26,6 @@ Public Class Form2
     Public DEEK As Object
     Public ENEK As Object
     Public FREK As Object
-    Public WIEK As Object
     Public MAEK As Object
     Public PHEK As Object
     Public CHEK As Object
@@ -467,7 +466,6 @@ Public Class Form2
             If i <> 69 And i <> 73 And i <> 77 Then                 'Nicht zu checken für "leere" Teilkurse in Semester 1
                 For j = 1 To 3                                      'Noteneingaben 2.-4.Semester: Wenn Eingabeschritt uebersprungenen wurde
                     If text2Boxes(i + j).Visible = True And text2Boxes(i + j).Text = "" And text2Boxes(i + j - 1).Visible = False Then
-                        Faechername(i)                              'Ausgabe in Dialogbox: erste Note eines später begonnenen Fachs leer gelassen
                         MsgBox("Bei Fächern (hier: " & Faechername(i) & "), die später als im 1. Semester begonnen werden, muss die erste Note eingetragen werden. Gegebenenfalls sind erwartete Noten einzutragen!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Fehler")
                         Exit Sub
                     End If
@@ -562,8 +560,7 @@ Public Class Form2
     Private Function Faechername(ByVal I As Integer)
         Dim faecher As String() = {"Deutsch", "Musik", "Bildende Kunst", "Englisch", "Französisch", "Latein", "Italienisch", "Darstellendes Spiel", "Politikwissenschaft", "Geschichte", "Geografie", "Philosophie", "Mathematik", "Physik", "Chemie", "Biologie", "Informatik", "Sport", "Sport", "Sporttheorie", "Chor", "Orchester", "Zusatzkurs " + TextBoxZK1.Text, "Zusatzkurs " + TextBoxZK2.Text, "Zusatzkurs " + TextBoxZK3.Text, "Zusatzkurs " + TextBoxZK4.Text, "Zusatzkurs " + TextBoxZK5.Text}
         I = Int(I / 4)      'zum Fach zugehörig - Fächer sind 4 Spalten breit
-        Dim FN = faecher(I)
-        Return FN
+        Return faecher(I)
     End Function
 
     ''' <summary>
@@ -580,7 +577,6 @@ Public Class Form2
         DEEK = 0
         ENEK = 0
         FREK = 0
-        WIEK = 0
         MAEK = 0
         PHEK = 0
         CHEK = 0
@@ -1091,8 +1087,7 @@ Public Class Form2
                 If text2Boxes(i).BackColor = Color.White Then                           'aber nicht, wenn schon eingebracht
                     If Val(text2Boxes(i).Text) = k Then                                 'einbringen, wenn noch keine 24 Kurse
                         If Anzahl3 < 24 Then
-                            Dim zklfd As Integer = i                                    'in zklfd sind die Ganzzahlbereiche für die ZK der 3. Spalte entsprechend Hinzugefügt- und Reihenfolge miteinbezogen
-                            If zklfd >= 69 And zklfd <= 80 Then                         'Sport: höchstens 4 Kurse (mehr bei Sport als Prüfungsfach)
+                            If i >= 69 And i <= 80 Then                                 'Sport: höchstens 4 Kurse (mehr bei Sport als Prüfungsfach)
                                 ' SP = 4 lets exactly one more sport course through, and only when
                                 ' sport is the 4th exam subject or the 5th component. Otherwise at
                                 ' most four sport courses are counted.
@@ -1101,7 +1096,7 @@ Public Class Form2
                                     Anzahl3 += 1
                                     SP += 1
                                 End If
-                            ElseIf zklfd >= 81 And zklfd <= 88 Then                     'Chor/Orchester: höchstens 2 Kurse, Begrenzungen beachten
+                            ElseIf i >= 81 And i <= 88 Then                             'Chor/Orchester: höchstens 2 Kurse, Begrenzungen beachten
                                 ' MUEK caps choir and orchestra at two courses, and ALLEZK caps
                                 ' all additional courses (boxes 81–108) at eight. LKEK allows at
                                 ' most two such courses tied to a row coloured as Leistungskurs.
@@ -1114,9 +1109,9 @@ Public Class Form2
                                     End If
                                     ALLEZK += 1
                                 End If
-                            ElseIf zklfd >= 89 And zklfd <= 108 Then                    'Zusatzkurse: Begrenzungen je Fach beachten
+                            ElseIf i >= 89 And i <= 108 Then                            'Zusatzkurse: Begrenzungen je Fach beachten
                                 Dim ZKandern As String = ""
-                                Select Case zklfd                                       'in welchem Zusatzkurs?
+                                Select Case i                                           'in welchem Zusatzkurs?
                                     Case 89 To 92
                                         ZKandern = TextBoxZK1.Text
                                     Case 93 To 96
