@@ -41,8 +41,8 @@ Public Class Form2
     Public FS(4) As Integer                               'Summen der Fremdsprachen
     Public NW(3) As Integer                               'Summen der Naturwissenschaften
     Public KF(3) As Integer                               'Summen der künstlerischen Fächer
-    Public L As Integer                                   'Physik-Summe
-    Public M As Integer                                   'Chemie-Summe
+    Public PHSumme As Integer                             'Physik-Summe
+    Public CHSumme As Integer                             'Chemie-Summe
 
     Public Sub New()
         InitializeComponent()
@@ -587,7 +587,7 @@ Public Class Form2
         ALLEZK = 0
         ' Every box must be reset to White first. All later choices test the colour, so colours
         ' left from an earlier click would keep courses counted.
-        For i = 1 To 108                                                'noch kein Feld im 1.Block belegt
+        For i = 1 To anzahlTb                                           'noch kein Feld im 1.Block belegt
             text2Boxes(i).BackColor = Color.White
         Next i
         For i = 0 To 17                                                 'LK
@@ -608,7 +608,7 @@ Public Class Form2
         ' LightPink a Leistungskurs, Yellow a counted basic course. LK grades 10, 11, 12, 13 and
         ' 9, 9, 9, 9 give Bl0 = (46 + 36) * 2 = 164. A hidden or empty pink box counts as Val("")
         ' = 0.
-        For i = 1 To 108                                                'Berechnung "Bl0": Summe der Punkte der 2 LK´s, doppelt gewertet
+        For i = 1 To anzahlTb                                           'Berechnung "Bl0": Summe der Punkte der 2 LK´s, doppelt gewertet
             If text2Boxes(i).BackColor = Color.LightPink Then
                 Bl0 += 2 * Val(text2Boxes(i).Text)
             End If
@@ -989,40 +989,40 @@ Public Class Form2
             Next i
         End If
         ' Biology is counted but neither physics nor chemistry is. One of them adds its two best
-        ' courses, or its best of semesters 1–3 when it is the 5th component. L and M are two-best
-        ' sums, and a tie goes to physics.
+        ' courses, or its best of semesters 1–3 when it is the 5th component. PHSumme and CHSumme
+        ' are two-best sums, and a tie goes to physics.
         If text2Boxes(61).BackColor <> Color.White And text2Boxes(53).BackColor = Color.White And text2Boxes(57).BackColor = Color.White Then 'weitere Naturwissenschaft neben Biologie (PH oder CH)
             Dim jj As Integer = 0
-            L = 0
+            PHSumme = 0
             If (text2Boxes(53).Visible = True And text2Boxes(54).Visible = True) Or (text2Boxes(55).Visible = True And text2Boxes(56).Visible = True) Then
                 For k = 15 To 1 Step -1
                     For i = 56 To 53 Step -1
                         If Val(text2Boxes(i).Text) = k And jj < 2 Then
-                            L += Val(text2Boxes(i).Text)
+                            PHSumme += Val(text2Boxes(i).Text)
                             jj += 1
                         End If
                     Next i
                 Next k
             End If
             Dim jjj As Integer = 0
-            M = 0
+            CHSumme = 0
             If (text2Boxes(57).Visible = True And text2Boxes(58).Visible = True) Or (text2Boxes(59).Visible = True And text2Boxes(60).Visible = True) Then
                 For k = 15 To 1 Step -1
                     For i = 60 To 57 Step -1
                         If Val(text2Boxes(i).Text) = k And jjj < 2 Then
-                            M += Val(text2Boxes(i).Text)
+                            CHSumme += Val(text2Boxes(i).Text)
                             jjj += 1
                         End If
                     Next i
                 Next k
             End If
             ' Dialog3 appears only when both sciences have a non-zero two-best sum.
-            If L <> 0 And M <> 0 Then
+            If PHSumme <> 0 And CHSumme <> 0 Then
                 Dialog3.ShowDialog()
             End If
             jj = 0
             jjj = 0
-            If Math.Max(L, M) = L Then
+            If Math.Max(PHSumme, CHSumme) = PHSumme Then
                 If PK_5 = "ph" Or PK_5 = "PH" Then
                     Dim PH As Boolean = False
                     For k = 15 To 1 Step -1
@@ -1049,7 +1049,7 @@ Public Class Form2
                         Next i
                     Next k
                 End If
-            ElseIf Math.Max(L, M) = M Then
+            ElseIf Math.Max(PHSumme, CHSumme) = CHSumme Then
                 If PK_5 = "ch" Or PK_5 = "CH" Then
                     Dim CH As Boolean = False
                     For k = 15 To 1 Step -1
@@ -1083,7 +1083,7 @@ Public Class Form2
         ' grade of 0 is never picked. Courses already coloured by the fixed rules above count
         ' against the 24, so this loop has to run after them.
         For k = 15 To 1 Step -1                                                         '"Blockfüllen": höchste Punkte verwenden
-            For i = 1 To 108
+            For i = 1 To anzahlTb
                 If text2Boxes(i).BackColor = Color.White Then                           'aber nicht, wenn schon eingebracht
                     If Val(text2Boxes(i).Text) = k Then                                 'einbringen, wenn noch keine 24 Kurse
                         If Anzahl3 < 24 Then
@@ -1110,18 +1110,18 @@ Public Class Form2
                                     ALLEZK += 1
                                 End If
                             ElseIf i >= 89 And i <= 108 Then                            'Zusatzkurse: Begrenzungen je Fach beachten
-                                Dim ZKandern As String = ""
+                                Dim ZKName As String = ""
                                 Select Case i                                           'in welchem Zusatzkurs?
                                     Case 89 To 92
-                                        ZKandern = TextBoxZK1.Text
+                                        ZKName = TextBoxZK1.Text
                                     Case 93 To 96
-                                        ZKandern = TextBoxZK2.Text
+                                        ZKName = TextBoxZK2.Text
                                     Case 97 To 100
-                                        ZKandern = TextBoxZK3.Text
+                                        ZKName = TextBoxZK3.Text
                                     Case 101 To 104
-                                        ZKandern = TextBoxZK4.Text
+                                        ZKName = TextBoxZK4.Text
                                     Case 105 To 108
-                                        ZKandern = TextBoxZK5.Text
+                                        ZKName = TextBoxZK5.Text
                                 End Select
                                 ' The case labels are compared with the course names taken from
                                 ' Form1.comboZBoxes, so they must match them character for
@@ -1129,7 +1129,7 @@ Public Class Form2
                                 ' Besides ALLEZK, EKGES caps the extension courses at four in
                                 ' total. Some of them also need a Form1 value of at least 3 for
                                 ' the related subject.
-                                Select Case ZKandern
+                                Select Case ZKName
                                     Case "Zusatzkurs DE"
                                         If DEEK < 2 And (LKEK < 2 Or Not text2Boxes(1).BackColor = Color.LightPink) And EKGES < 4 And ALLEZK < 8 Then
                                             text2Boxes(i).BackColor = Color.Yellow
@@ -1249,7 +1249,7 @@ Public Class Form2
                 Exit For
             End If
         Next k
-        For i = 1 To 108                                                                'Berechnen der Punkte der übrigen Kurse
+        For i = 1 To anzahlTb                                                           'Berechnen der Punkte der übrigen Kurse
             If text2Boxes(i).BackColor = Color.Yellow Then
                 Bl3 += Val(text2Boxes(i).Text)
             End If
@@ -1258,7 +1258,7 @@ Public Class Form2
         TextBox105.Text = (Bl0 + Bl3).ToString                                          'Gesamtpunktzahl Block1
         ' Any counted box with 0 points fails, including an empty one, since Val("") is 0. The box
         ' index is placed in front of the message text.
-        For i = 1 To 108                                                                'Prüfen, ob eingebrachte Kurse mit null Punkten
+        For i = 1 To anzahlTb                                                           'Prüfen, ob eingebrachte Kurse mit null Punkten
             If text2Boxes(i).BackColor <> Color.White And Val(text2Boxes(i).Text) = 0 Then
                 MsgBox(CStr(i) & "Das Abitur ist nicht bestanden. Kurse mit null Punkten können nicht in den 1. Block eingebracht werden!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Sorry!")
                 Abi = False
@@ -1269,7 +1269,7 @@ Public Class Form2
         ' counted basic courses under 5, or Bl3 below 120. Each one sets Abi to False, but the
         ' remaining checks still run and show their own messages.
         Dim unter As Integer = 0                                                        'Prüfen, ob >2 LK-Ausfälle im 1.Block
-        For i = 1 To 108
+        For i = 1 To anzahlTb
             If text2Boxes(i).BackColor = Color.LightPink And Val(text2Boxes(i).Text) < 5 Then
                 unter += 1
             End If
@@ -1283,7 +1283,7 @@ Public Class Form2
             Abi = False
         End If
         unter = 0                                                                       'Prüfen, ob >4 Grundkurs-Ausfälle im 1.Block
-        For i = 1 To 108
+        For i = 1 To anzahlTb
             If text2Boxes(i).BackColor = Color.Yellow And Val(text2Boxes(i).Text) < 5 Then
                 unter += 1
             End If
@@ -1409,7 +1409,7 @@ Public Class Form2
             Case 481 To 498
                 Durchschnitt = "2,9"
 
-            Case 444 To 516
+            Case 499 To 516
                 Durchschnitt = "2,8"
 
             Case 517 To 534
@@ -1484,7 +1484,7 @@ Public Class Form2
         If MsgBox("Es werden alle Prüfungsergebnisse und alle Noten noch nicht beendeter Semester gelöscht!", MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, "Warnung!") = vbCancel Then
             Exit Sub
         End If
-        For i = 1 To 108
+        For i = 1 To anzahlTb
             text2Boxes(i).BackColor = Color.White               'alle Hintergründe weiß
         Next i
         If Not CheckBox2.Checked Then
@@ -1542,16 +1542,16 @@ Public Class Form2
                 Exit Do
             End If
             i += 1
-        Loop Until i > 108
+        Loop Until i > anzahlTb
         ' Right and Left skip hidden boxes. Focus on a hidden box does not move focus, so the loop
         ' keeps stepping. Reaching box 108 hands focus to TextBox91 even when box 108 is visible.
-        If e.KeyCode = Keys.Right And zeile < 108 Then
+        If e.KeyCode = Keys.Right And zeile < anzahlTb Then
             i = 0
             Do
                 i += 1
                 text2Boxes(zeile + i).Focus()
-            Loop Until text2Boxes(zeile + i).Visible Or zeile + i = 108
-            If zeile + i = 108 Then
+            Loop Until text2Boxes(zeile + i).Visible Or zeile + i = anzahlTb
+            If zeile + i = anzahlTb Then
                 TextBox91.Focus()                                                                           'nach rechts weiter zum 2. Block
             End If
         End If
@@ -1601,7 +1601,7 @@ Public Class Form2
         End If
         If e.KeyCode = Keys.Left Then
             ' Left from the first exam field goes back to the last visible grade box.
-            Dim zeile As Integer = 108
+            Dim zeile As Integer = anzahlTb
             Do
                 If text2Boxes(zeile).Visible Then
                     Exit Do
