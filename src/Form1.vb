@@ -23,11 +23,11 @@ Public Class Form1
     ''' Choose the course type for rows 21 to 25 (indices 1 to 5).
     ''' </summary>
     Public comboZBoxes() As ComboBox = Nothing
-    Public myfont As Object = New Font("Microsoft Sans Serif", 9.75, FontStyle.Regular, GraphicsUnit.Point)
-    Public mysizeCombo As Object = New Size(53, 21)
-    Public mysizeZCombo As Object = New Size(122, 21)
-    Public mysizeCheck As Object = New Size(20, 20)
-    Public mysizeText As Object = New Size(44, 22)
+    Public myfont As Font = New Font("Microsoft Sans Serif", 9.75, FontStyle.Regular, GraphicsUnit.Point)
+    Public mysizeCombo As Size = New Size(53, 21)
+    Public mysizeZCombo As Size = New Size(122, 21)
+    Public mysizeCheck As Size = New Size(20, 20)
+    Public mysizeText As Size = New Size(44, 22)
 
     ''' <summary>
     ''' Builds the 25-row grid at runtime: a role combo, four semester check boxes and an hours box

@@ -3,8 +3,8 @@ Imports System.ComponentModel
 Public Class Form2
     Public text2Boxes As TextBox() = Nothing                '(Noten-) Textboxen im Array
     Public anzahlTb As Integer = 108                        'Anzahl der Textboxen
-    Public myfont = New Font("Microsoft Sans Serif", 8.25, Drawing.FontStyle.Regular, GraphicsUnit.Point)
-    Public mysizeText = New Size(43, 20)                    'Breite und Höhe einer Textbox
+    Public myfont As Font = New Font("Microsoft Sans Serif", 8.25, Drawing.FontStyle.Regular, GraphicsUnit.Point)
+    Public mysizeText As Size = New Size(43, 20)            'Breite und Höhe einer Textbox
     ''' <summary>
     ''' These are the allowed entries, including blank and one-digit grades with a leading zero. The
     ''' list is sorted at load for the binary search.
@@ -21,19 +21,19 @@ Public Class Form2
     ''' <summary>
     ''' These are counters for the course caps in Block1_Berechnung and are reset to 0 at its start.
     ''' </summary>
-    Public SP As Object
-    Public MUEK As Object
-    Public DEEK As Object
-    Public ENEK As Object
-    Public FREK As Object
-    Public MAEK As Object
-    Public PHEK As Object
-    Public CHEK As Object
-    Public BIEK As Object
-    Public LKEK As Object
-    Public EKGES As Object
-    Public SEMK As Object
-    Public ALLEZK As Object
+    Public SP As Integer
+    Public MUEK As Integer
+    Public DEEK As Integer
+    Public ENEK As Integer
+    Public FREK As Integer
+    Public MAEK As Integer
+    Public PHEK As Integer
+    Public CHEK As Integer
+    Public BIEK As Integer
+    Public LKEK As Integer
+    Public EKGES As Integer
+    Public SEMK As Integer
+    Public ALLEZK As Integer
     ''' <summary>
     ''' The sums are stored from index 1 upward; index 0 of AF2, FS, NW and KF stays 0.
     ''' </summary>
