@@ -147,25 +147,25 @@ Public Class Form2
             End If
         Next i
         Select Case i
-            Case = 1
+            Case 1
                 LF_1 = "DE"
 
-            Case = 4
+            Case 4
                 LF_1 = "EN"
 
-            Case = 5
+            Case 5
                 LF_1 = "FR"
 
-            Case = 13
+            Case 13
                 LF_1 = "MA"
 
-            Case = 14
+            Case 14
                 LF_1 = "PH"
 
-            Case = 15
+            Case 15
                 LF_1 = "CH"
 
-            Case = 16
+            Case 16
                 LF_1 = "BI"
 
         End Select
@@ -178,43 +178,43 @@ Public Class Form2
             End If
         Next j
         Select Case j
-            Case = 1
+            Case 1
                 LF_2 = "DE"
 
-            Case = 2
+            Case 2
                 LF_2 = "MU"
 
-            Case = 3
+            Case 3
                 LF_2 = "KU"
 
-            Case = 4
+            Case 4
                 LF_2 = "EN"
 
-            Case = 5
+            Case 5
                 LF_2 = "FR"
 
-            Case = 9
+            Case 9
                 LF_2 = "PW"
 
-            Case = 10
+            Case 10
                 LF_2 = "GE"
 
-            Case = 11
+            Case 11
                 LF_2 = "GEO"
 
-            Case = 12
+            Case 12
                 LF_2 = "PL"
 
-            Case = 13
+            Case 13
                 LF_2 = "MA"
 
-            Case = 14
+            Case 14
                 LF_2 = "PH"
 
-            Case = 15
+            Case 15
                 LF_2 = "CH"
 
-            Case = 16
+            Case 16
                 LF_2 = "BI"
 
         End Select
@@ -231,46 +231,46 @@ Public Class Form2
         ' parts use lower-case codes matched against Gfaecher. Rows without a case leave PF_3
         ' unchanged.
         Select Case i
-            Case = 1
+            Case 1
                 PF_3 = "de"
 
-            Case = 2
+            Case 2
                 PF_3 = "mu"
 
-            Case = 3
+            Case 3
                 PF_3 = "ku"
 
-            Case = 4
+            Case 4
                 PF_3 = "en"
 
-            Case = 5
+            Case 5
                 PF_3 = "fr"
 
-            Case = 6
+            Case 6
                 PF_3 = "la"
 
-            Case = 9
+            Case 9
                 PF_3 = "pw"
 
-            Case = 10
+            Case 10
                 PF_3 = "ge"
 
-            Case = 11
+            Case 11
                 PF_3 = "geo"
 
-            Case = 12
+            Case 12
                 PF_3 = "pl"
 
-            Case = 13
+            Case 13
                 PF_3 = "ma"
 
-            Case = 14
+            Case 14
                 PF_3 = "ph"
 
-            Case = 15
+            Case 15
                 PF_3 = "ch"
 
-            Case = 16
+            Case 16
                 PF_3 = "bi"
 
         End Select
@@ -284,52 +284,52 @@ Public Class Form2
             End If
         Next i
         Select Case i
-            Case = 1
+            Case 1
                 PF_4 = "de"
 
-            Case = 2
+            Case 2
                 PF_4 = "mu"
 
-            Case = 3
+            Case 3
                 PF_4 = "ku"
 
-            Case = 4
+            Case 4
                 PF_4 = "en"
 
-            Case = 5
+            Case 5
                 PF_4 = "fr"
 
-            Case = 6
+            Case 6
                 PF_4 = "la"
 
-            Case = 9
+            Case 9
                 PF_4 = "pw"
 
-            Case = 10
+            Case 10
                 PF_4 = "ge"
 
-            Case = 11
+            Case 11
                 PF_4 = "geo"
 
-            Case = 12
+            Case 12
                 PF_4 = "pl"
 
-            Case = 13
+            Case 13
                 PF_4 = "ma"
 
-            Case = 14
+            Case 14
                 PF_4 = "ph"
 
-            Case = 15
+            Case 15
                 PF_4 = "ch"
 
-            Case = 16
+            Case 16
                 PF_4 = "bi"
 
-            Case = 17
+            Case 17
                 PF_4 = "in"
 
-            Case = 18
+            Case 18
                 PF_4 = "sp"
 
         End Select
@@ -349,58 +349,58 @@ Public Class Form2
             End If
         Next i
         Select Case i
-            Case = 1
+            Case 1
                 PK_5 = "de"
 
-            Case = 2
+            Case 2
                 PK_5 = "mu"
 
-            Case = 3
+            Case 3
                 PK_5 = "ku"
 
-            Case = 4
+            Case 4
                 PK_5 = "en"
 
-            Case = 5
+            Case 5
                 PK_5 = "fr"
 
-            Case = 6
+            Case 6
                 PK_5 = "la"
 
-            Case = 7
+            Case 7
                 PK_5 = "it"
 
-            Case = 8
+            Case 8
                 PK_5 = "ds"
 
-            Case = 9
+            Case 9
                 PK_5 = "pw"
 
-            Case = 10
+            Case 10
                 PK_5 = "ge"
 
-            Case = 11
+            Case 11
                 PK_5 = "geo"
 
-            Case = 12
+            Case 12
                 PK_5 = "pl"
 
-            Case = 13
+            Case 13
                 PK_5 = "ma"
 
-            Case = 14
+            Case 14
                 PK_5 = "ph"
 
-            Case = 15
+            Case 15
                 PK_5 = "ch"
 
-            Case = 16
+            Case 16
                 PK_5 = "bi"
 
-            Case = 17
+            Case 17
                 PK_5 = "in"
 
-            Case = 18
+            Case 18
                 PK_5 = "sp"
 
         End Select
@@ -1481,7 +1481,7 @@ Public Class Form2
     ''' are always cleared.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If MsgBox("Es werden alle Prüfungsergebnisse und alle Noten noch nicht beendeter Semester gelöscht!", MsgBoxStyle.Critical + MsgBoxStyle.OkCancel + MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, "Warnung!") = vbCancel Then
+        If MsgBox("Es werden alle Prüfungsergebnisse und alle Noten noch nicht beendeter Semester gelöscht!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkCancel, "Warnung!") = vbCancel Then
             Exit Sub
         End If
         For i = 1 To anzahlTb
